@@ -247,7 +247,7 @@ notextbox:
         bitmap = BitonalConverter.Converter.ConvertToBitonal(bitmap, Convert.ToInt32(QualityWhite.Value))
 
         'Saves The Image to the working directory
-        bitmap.Save(Application.StartupPath + "\" + TText + ".bmp", ImageFormat.Bmp)
+        bitmap.Save(Application.StartupPath + Path.DirectorySeparatorChar + TText + ".bmp", ImageFormat.Bmp)
 
 
     End Sub
@@ -300,7 +300,7 @@ notextbox:
         PictureBox4.Image = bitmap
 
         'Saves The Image to the working directory
-        bitmap.Save(Application.StartupPath + "\" + TText + " on.bmp", ImageFormat.Bmp)
+        bitmap.Save(Application.StartupPath + Path.DirectorySeparatorChar + TText + " on.bmp", ImageFormat.Bmp)
 
 
     End Sub
@@ -362,7 +362,7 @@ notextbox:
 
         'Saves The Image to the working directory
         On Error GoTo notext
-        bitmap.Save(Application.StartupPath + "\" + NewName + ".bmp", ImageFormat.Bmp)
+        bitmap.Save(Application.StartupPath + Path.DirectorySeparatorChar + NewName + ".bmp", ImageFormat.Bmp)
         Exit Sub
 notext:
         MsgBox("Please Enter A Valid File Name")
@@ -417,7 +417,7 @@ notext:
         PictureBox4.Image = bitmap
 
         'Saves The Image to the working directory
-        bitmap.Save(Application.StartupPath + "\" + NewName + " on.bmp", ImageFormat.Bmp)
+        bitmap.Save(Application.StartupPath + Path.DirectorySeparatorChar + NewName + " on.bmp", ImageFormat.Bmp)
     End Sub
 
 End Class
