@@ -94,9 +94,18 @@ Public Class MeldaVelBMP
         ' afterwards would cover the text.
         canvas.FillRectangle(printBkBrush, 0, 0, imgWidth, imgHeight)
         canvas.DrawString(TText, printFont, printBrush, printVRect, abc)
+        canvas.Dispose()
+        printFont.Dispose()
+        printBrush.Dispose()
+        printBkBrush.Dispose()
+        strFormat.Dispose()
+        abc.Dispose()
         ' The quality value, 100 to 1000 in steps of 10, is passed unchanged. The returned bitmap
         ' replaces the drawn one and is the one shown.
+        Dim drawn As System.Drawing.Bitmap = bitmap
         bitmap = BitonalConverter.Converter.ConvertToBitonal(bitmap, Convert.ToInt32(QualityBlack.Value))
+        drawn.Dispose()
+        If PictureBox4.Image IsNot Nothing Then PictureBox4.Image.Dispose()
         PictureBox4.Image = bitmap
 
     End Sub
@@ -147,8 +156,17 @@ Public Class MeldaVelBMP
         printBkBrush.Color = Color.White
         canvas.FillRectangle(printBkBrush, 0, 0, imgWidth, imgHeight)
         canvas.DrawString(TText, printFont, printBrush, printVRect, abc)
+        canvas.Dispose()
+        printFont.Dispose()
+        printBrush.Dispose()
+        printBkBrush.Dispose()
+        strFormat.Dispose()
+        abc.Dispose()
+        Dim drawn As System.Drawing.Bitmap = bitmap
         bitmap = BitonalConverter.Converter.ConvertToBitonal(bitmap, Convert.ToInt32(QualityWhite.Value))
+        drawn.Dispose()
 
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = bitmap
 
     End Sub
@@ -242,12 +260,21 @@ notextbox:
         printBkBrush.Color = Color.White
         canvas.FillRectangle(printBkBrush, 0, 0, imgWidth, imgHeight)
         canvas.DrawString(TText, printFont, printBrush, printVRect, abc)
+        canvas.Dispose()
+        printFont.Dispose()
+        printBrush.Dispose()
+        printBkBrush.Dispose()
+        strFormat.Dispose()
+        abc.Dispose()
         ' The file is named after the text itself. Text "AB" gives "AB.bmp" here and "AB on.bmp"
         ' from SaveBlack, both in the application folder.
+        Dim drawn As System.Drawing.Bitmap = bitmap
         bitmap = BitonalConverter.Converter.ConvertToBitonal(bitmap, Convert.ToInt32(QualityWhite.Value))
+        drawn.Dispose()
 
         'Saves The Image to the working directory
         bitmap.Save(Application.StartupPath + Path.DirectorySeparatorChar + TText + ".bmp", ImageFormat.Bmp)
+        bitmap.Dispose()
 
 
     End Sub
@@ -294,9 +321,18 @@ notextbox:
         printBkBrush.Color = Color.Black
         canvas.FillRectangle(printBkBrush, 0, 0, imgWidth, imgHeight)
         canvas.DrawString(TText, printFont, printBrush, printVRect, abc)
+        canvas.Dispose()
+        printFont.Dispose()
+        printBrush.Dispose()
+        printBkBrush.Dispose()
+        strFormat.Dispose()
+        abc.Dispose()
+        Dim drawn As System.Drawing.Bitmap = bitmap
         bitmap = BitonalConverter.Converter.ConvertToBitonal(bitmap, Convert.ToInt32(QualityBlack.Value))
+        drawn.Dispose()
         ' Saving also refreshes the "Preview On" box, while SaveWhite leaves PictureBox1
         ' untouched.
+        If PictureBox4.Image IsNot Nothing Then PictureBox4.Image.Dispose()
         PictureBox4.Image = bitmap
 
         'Saves The Image to the working directory
@@ -358,11 +394,20 @@ notextbox:
         printBkBrush.Color = Color.White
         canvas.FillRectangle(printBkBrush, 0, 0, imgWidth, imgHeight)
         canvas.DrawString(TText, printFont, printBrush, printVRect, abc)
+        canvas.Dispose()
+        printFont.Dispose()
+        printBrush.Dispose()
+        printBkBrush.Dispose()
+        strFormat.Dispose()
+        abc.Dispose()
+        Dim drawn As System.Drawing.Bitmap = bitmap
         bitmap = BitonalConverter.Converter.ConvertToBitonal(bitmap, Convert.ToInt32(QualityWhite.Value))
+        drawn.Dispose()
 
         'Saves The Image to the working directory
         On Error GoTo notext
         bitmap.Save(Application.StartupPath + Path.DirectorySeparatorChar + NewName + ".bmp", ImageFormat.Bmp)
+        bitmap.Dispose()
         Exit Sub
 notext:
         MsgBox("Please Enter A Valid File Name")
@@ -413,7 +458,16 @@ notext:
         printBkBrush.Color = Color.Black
         canvas.FillRectangle(printBkBrush, 0, 0, imgWidth, imgHeight)
         canvas.DrawString(TText, printFont, printBrush, printVRect, abc)
+        canvas.Dispose()
+        printFont.Dispose()
+        printBrush.Dispose()
+        printBkBrush.Dispose()
+        strFormat.Dispose()
+        abc.Dispose()
+        Dim drawn As System.Drawing.Bitmap = bitmap
         bitmap = BitonalConverter.Converter.ConvertToBitonal(bitmap, Convert.ToInt32(QualityBlack.Value))
+        drawn.Dispose()
+        If PictureBox4.Image IsNot Nothing Then PictureBox4.Image.Dispose()
         PictureBox4.Image = bitmap
 
         'Saves The Image to the working directory

@@ -75,10 +75,11 @@ Public Class MeldaVelBMPTests
     Public Sub EachQualityRedrawsOnlyItsOwnPreview()
         Dim form As MeldaVelBMP = Shown()
         Dim white As Image = form.PictureBox1.Image
+        Dim whitePixels As String = Pixels(white)
         Dim black As Image = form.PictureBox4.Image
 
         form.QualityWhite.Value = 100
-        Assert.NotEqual(Pixels(white), Pixels(form.PictureBox1.Image))
+        Assert.NotEqual(whitePixels, Pixels(form.PictureBox1.Image))
         Assert.Same(black, form.PictureBox4.Image)
         white = form.PictureBox1.Image
 
