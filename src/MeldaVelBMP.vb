@@ -48,7 +48,6 @@ Public Class MeldaVelBMP
     Public Sub CreateBlackImage()
 
         Dim bitmap As System.Drawing.Bitmap
-        Dim imgSorg As String
         Dim imgSfont As String
         Dim imgScolor As Color
         Dim TText As String
@@ -70,7 +69,6 @@ Public Class MeldaVelBMP
         imgFntsize = Convert.ToInt32(SFont.Value)
         imgHeight = 32
         imgWidth = 80
-        imgSorg = TextBox1.Text
         bitmap = New System.Drawing.Bitmap(imgWidth, imgHeight)
         canvas = Graphics.FromImage(bitmap)
         ' The size is in points. For example, 12 pt at 96 DPI is 16 px, half the 32 px height.
@@ -117,7 +115,6 @@ Public Class MeldaVelBMP
     Public Sub CreateWhiteImage()
 
         Dim bitmap As System.Drawing.Bitmap
-        Dim imgSorg As String
         Dim imgSfont As String
         Dim imgScolor As Color
         Dim TText As String
@@ -138,7 +135,6 @@ Public Class MeldaVelBMP
         imgFntsize = Convert.ToInt32(SFont.Value)
         imgHeight = 32
         imgWidth = 80
-        imgSorg = TextBox1.Text
         bitmap = New System.Drawing.Bitmap(imgWidth, imgHeight)
         canvas = Graphics.FromImage(bitmap)
         printFont = New Font(imgSfont, imgFntsize)
@@ -219,7 +215,6 @@ notextbox:
     Public Sub SaveWhite()
 
         Dim bitmap As System.Drawing.Bitmap
-        Dim imgSorg As String
         Dim imgSfont As String
         Dim imgScolor As Color
         Dim TText As String
@@ -241,7 +236,6 @@ notextbox:
         imgFntsize = Convert.ToInt32(SFont.Value)
         imgHeight = 32
         imgWidth = 80
-        imgSorg = TextBox1.Text
         'Creates the bitmap then adds the text and formatting to it
         bitmap = New System.Drawing.Bitmap(imgWidth, imgHeight)
         canvas = Graphics.FromImage(bitmap)
@@ -282,7 +276,6 @@ notextbox:
     Public Sub SaveBlack()
 
         Dim bitmap As System.Drawing.Bitmap
-        Dim imgSorg As String
         Dim imgSfont As String
         Dim imgScolor As Color
         Dim TText As String
@@ -303,7 +296,6 @@ notextbox:
         imgFntsize = Convert.ToInt32(SFont.Value)
         imgHeight = 32
         imgWidth = 80
-        imgSorg = TextBox1.Text
         bitmap = New System.Drawing.Bitmap(imgWidth, imgHeight)
         canvas = Graphics.FromImage(bitmap)
         printFont = New Font(imgSfont, imgFntsize)
@@ -353,7 +345,6 @@ notextbox:
     Public Sub SaveNewWhite()
 
         Dim bitmap As System.Drawing.Bitmap
-        Dim imgSorg As String
         Dim imgSfont As String
         Dim imgScolor As Color
         Dim TText As String
@@ -375,7 +366,6 @@ notextbox:
         imgFntsize = Convert.ToInt32(SFont.Value)
         imgHeight = 32
         imgWidth = 80
-        imgSorg = TextBox1.Text
         'Creates the bitmap then adds the text and formatting to it
         bitmap = New System.Drawing.Bitmap(imgWidth, imgHeight)
         canvas = Graphics.FromImage(bitmap)
@@ -417,7 +407,6 @@ notext:
     Public Sub SaveNewBlack()
 
         Dim bitmap As System.Drawing.Bitmap
-        Dim imgSorg As String
         Dim imgSfont As String
         Dim imgScolor As Color
         Dim TText As String
@@ -439,7 +428,6 @@ notext:
         imgFntsize = Convert.ToInt32(SFont.Value)
         imgHeight = 32
         imgWidth = 80
-        imgSorg = TextBox1.Text
         'Creates the bitmap then adds the text and formatting to it
         bitmap = New System.Drawing.Bitmap(imgWidth, imgHeight)
         canvas = Graphics.FromImage(bitmap)
