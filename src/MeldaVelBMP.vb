@@ -60,7 +60,6 @@ Public Class MeldaVelBMP
         Dim printVRect As PointF
         Dim printBkBrush As SolidBrush
         Dim strFormat As StringFormat
-        Dim abc As StringFormat
 
         TText = TextBox1.Text
         imgScolor = Color.White
@@ -80,24 +79,18 @@ Public Class MeldaVelBMP
         printBkBrush = New SolidBrush(Color.Black)
 
         strFormat = New StringFormat(StringFormatFlags.NoClip)
-        ' abc copies strFormat before the alignments are set, so it needs its own alignment lines.
-        ' Only abc is passed to DrawString.
-        abc = New StringFormat(strFormat)
         strFormat.LineAlignment = StringAlignment.Center
         strFormat.Alignment = StringAlignment.Center
-        abc.LineAlignment = StringAlignment.Center
-        abc.Alignment = StringAlignment.Center
         printBkBrush.Color = Color.Black
         ' The fill must come before DrawString. A new Bitmap starts fully transparent, and filling
         ' afterwards would cover the text.
         canvas.FillRectangle(printBkBrush, 0, 0, imgWidth, imgHeight)
-        canvas.DrawString(TText, printFont, printBrush, printVRect, abc)
+        canvas.DrawString(TText, printFont, printBrush, printVRect, strFormat)
         canvas.Dispose()
         printFont.Dispose()
         printBrush.Dispose()
         printBkBrush.Dispose()
         strFormat.Dispose()
-        abc.Dispose()
         ' The quality value, 100 to 1000 in steps of 10, is passed unchanged. The returned bitmap
         ' replaces the drawn one and is the one shown.
         Dim drawn As System.Drawing.Bitmap = bitmap
@@ -127,7 +120,6 @@ Public Class MeldaVelBMP
         Dim printVRect As PointF
         Dim printBkBrush As SolidBrush
         Dim strFormat As StringFormat
-        Dim abc As StringFormat
 
         TText = TextBox1.Text
         imgScolor = Color.Black
@@ -143,21 +135,17 @@ Public Class MeldaVelBMP
         printBkBrush = New SolidBrush(Color.White)
 
         strFormat = New StringFormat(StringFormatFlags.NoClip)
-        abc = New StringFormat(strFormat)
         strFormat.LineAlignment = StringAlignment.Center
         strFormat.Alignment = StringAlignment.Center
-        abc.LineAlignment = StringAlignment.Center
-        abc.Alignment = StringAlignment.Center
 
         printBkBrush.Color = Color.White
         canvas.FillRectangle(printBkBrush, 0, 0, imgWidth, imgHeight)
-        canvas.DrawString(TText, printFont, printBrush, printVRect, abc)
+        canvas.DrawString(TText, printFont, printBrush, printVRect, strFormat)
         canvas.Dispose()
         printFont.Dispose()
         printBrush.Dispose()
         printBkBrush.Dispose()
         strFormat.Dispose()
-        abc.Dispose()
         Dim drawn As System.Drawing.Bitmap = bitmap
         bitmap = BitonalConverter.Converter.ConvertToBitonal(bitmap, Convert.ToInt32(QualityWhite.Value))
         drawn.Dispose()
@@ -227,7 +215,6 @@ notextbox:
         Dim printVRect As PointF
         Dim printBkBrush As SolidBrush
         Dim strFormat As StringFormat
-        Dim abc As StringFormat
 
         'Variables for for the textbox data
         TText = TextBox1.Text
@@ -245,21 +232,17 @@ notextbox:
         printBkBrush = New SolidBrush(Color.White)
 
         strFormat = New StringFormat(StringFormatFlags.NoClip)
-        abc = New StringFormat(strFormat)
         strFormat.LineAlignment = StringAlignment.Center
         strFormat.Alignment = StringAlignment.Center
-        abc.LineAlignment = StringAlignment.Center
-        abc.Alignment = StringAlignment.Center
 
         printBkBrush.Color = Color.White
         canvas.FillRectangle(printBkBrush, 0, 0, imgWidth, imgHeight)
-        canvas.DrawString(TText, printFont, printBrush, printVRect, abc)
+        canvas.DrawString(TText, printFont, printBrush, printVRect, strFormat)
         canvas.Dispose()
         printFont.Dispose()
         printBrush.Dispose()
         printBkBrush.Dispose()
         strFormat.Dispose()
-        abc.Dispose()
         ' The file is named after the text itself. Text "AB" gives "AB.bmp" here and "AB on.bmp"
         ' from SaveBlack, both in the application folder.
         Dim drawn As System.Drawing.Bitmap = bitmap
@@ -288,7 +271,6 @@ notextbox:
         Dim printVRect As PointF
         Dim printBkBrush As SolidBrush
         Dim strFormat As StringFormat
-        Dim abc As StringFormat
         'Variables for for the textbox data
         TText = TextBox1.Text
         imgScolor = Color.White
@@ -304,21 +286,17 @@ notextbox:
         printBkBrush = New SolidBrush(Color.Black)
 
         strFormat = New StringFormat(StringFormatFlags.NoClip)
-        abc = New StringFormat(strFormat)
         strFormat.LineAlignment = StringAlignment.Center
         strFormat.Alignment = StringAlignment.Center
-        abc.LineAlignment = StringAlignment.Center
-        abc.Alignment = StringAlignment.Center
 
         printBkBrush.Color = Color.Black
         canvas.FillRectangle(printBkBrush, 0, 0, imgWidth, imgHeight)
-        canvas.DrawString(TText, printFont, printBrush, printVRect, abc)
+        canvas.DrawString(TText, printFont, printBrush, printVRect, strFormat)
         canvas.Dispose()
         printFont.Dispose()
         printBrush.Dispose()
         printBkBrush.Dispose()
         strFormat.Dispose()
-        abc.Dispose()
         Dim drawn As System.Drawing.Bitmap = bitmap
         bitmap = BitonalConverter.Converter.ConvertToBitonal(bitmap, Convert.ToInt32(QualityBlack.Value))
         drawn.Dispose()
@@ -357,7 +335,6 @@ notextbox:
         Dim printVRect As PointF
         Dim printBkBrush As SolidBrush
         Dim strFormat As StringFormat
-        Dim abc As StringFormat
 
         'Variables for for the textbox data
         TText = TextBox1.Text
@@ -375,21 +352,17 @@ notextbox:
         printBkBrush = New SolidBrush(Color.White)
 
         strFormat = New StringFormat(StringFormatFlags.NoClip)
-        abc = New StringFormat(strFormat)
         strFormat.LineAlignment = StringAlignment.Center
         strFormat.Alignment = StringAlignment.Center
-        abc.LineAlignment = StringAlignment.Center
-        abc.Alignment = StringAlignment.Center
 
         printBkBrush.Color = Color.White
         canvas.FillRectangle(printBkBrush, 0, 0, imgWidth, imgHeight)
-        canvas.DrawString(TText, printFont, printBrush, printVRect, abc)
+        canvas.DrawString(TText, printFont, printBrush, printVRect, strFormat)
         canvas.Dispose()
         printFont.Dispose()
         printBrush.Dispose()
         printBkBrush.Dispose()
         strFormat.Dispose()
-        abc.Dispose()
         Dim drawn As System.Drawing.Bitmap = bitmap
         bitmap = BitonalConverter.Converter.ConvertToBitonal(bitmap, Convert.ToInt32(QualityWhite.Value))
         drawn.Dispose()
@@ -419,7 +392,6 @@ notext:
         Dim printVRect As PointF
         Dim printBkBrush As SolidBrush
         Dim strFormat As StringFormat
-        Dim abc As StringFormat
 
         'Variables for for the textbox data
         TText = TextBox1.Text
@@ -437,21 +409,17 @@ notext:
         printBkBrush = New SolidBrush(Color.Black)
 
         strFormat = New StringFormat(StringFormatFlags.NoClip)
-        abc = New StringFormat(strFormat)
         strFormat.LineAlignment = StringAlignment.Center
         strFormat.Alignment = StringAlignment.Center
-        abc.LineAlignment = StringAlignment.Center
-        abc.Alignment = StringAlignment.Center
 
         printBkBrush.Color = Color.Black
         canvas.FillRectangle(printBkBrush, 0, 0, imgWidth, imgHeight)
-        canvas.DrawString(TText, printFont, printBrush, printVRect, abc)
+        canvas.DrawString(TText, printFont, printBrush, printVRect, strFormat)
         canvas.Dispose()
         printFont.Dispose()
         printBrush.Dispose()
         printBkBrush.Dispose()
         strFormat.Dispose()
-        abc.Dispose()
         Dim drawn As System.Drawing.Bitmap = bitmap
         bitmap = BitonalConverter.Converter.ConvertToBitonal(bitmap, Convert.ToInt32(QualityBlack.Value))
         drawn.Dispose()
