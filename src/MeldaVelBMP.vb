@@ -57,7 +57,7 @@ Public Class MeldaVelBMP
         Dim canvas As Graphics
         Dim printFont As Font
         Dim printBrush As SolidBrush
-        Dim printVRect As PointF
+        Dim printCentre As PointF
         Dim printBkBrush As SolidBrush
         Dim strFormat As StringFormat
 
@@ -74,7 +74,7 @@ Public Class MeldaVelBMP
         printFont = New Font(imgSfont, imgFntsize)
         ' (40, 16) is the centre of the 80x32 bitmap. With centred alignment on both axes, the
         ' text is centred on this point and can spill past the edges when it is too wide.
-        printVRect = New PointF(40, 16)
+        printCentre = New PointF(40, 16)
         printBrush = New SolidBrush(imgScolor)
         printBkBrush = New SolidBrush(Color.Black)
 
@@ -85,7 +85,7 @@ Public Class MeldaVelBMP
         ' The fill must come before DrawString. A new Bitmap starts fully transparent, and filling
         ' afterwards would cover the text.
         canvas.FillRectangle(printBkBrush, 0, 0, imgWidth, imgHeight)
-        canvas.DrawString(TText, printFont, printBrush, printVRect, strFormat)
+        canvas.DrawString(TText, printFont, printBrush, printCentre, strFormat)
         canvas.Dispose()
         printFont.Dispose()
         printBrush.Dispose()
@@ -117,7 +117,7 @@ Public Class MeldaVelBMP
         Dim canvas As Graphics
         Dim printFont As Font
         Dim printBrush As SolidBrush
-        Dim printVRect As PointF
+        Dim printCentre As PointF
         Dim printBkBrush As SolidBrush
         Dim strFormat As StringFormat
 
@@ -130,7 +130,7 @@ Public Class MeldaVelBMP
         bitmap = New System.Drawing.Bitmap(imgWidth, imgHeight)
         canvas = Graphics.FromImage(bitmap)
         printFont = New Font(imgSfont, imgFntsize)
-        printVRect = New PointF(40, 16)
+        printCentre = New PointF(40, 16)
         printBrush = New SolidBrush(imgScolor)
         printBkBrush = New SolidBrush(Color.White)
 
@@ -140,7 +140,7 @@ Public Class MeldaVelBMP
 
         printBkBrush.Color = Color.White
         canvas.FillRectangle(printBkBrush, 0, 0, imgWidth, imgHeight)
-        canvas.DrawString(TText, printFont, printBrush, printVRect, strFormat)
+        canvas.DrawString(TText, printFont, printBrush, printCentre, strFormat)
         canvas.Dispose()
         printFont.Dispose()
         printBrush.Dispose()
@@ -212,7 +212,7 @@ notextbox:
         Dim canvas As Graphics
         Dim printFont As Font
         Dim printBrush As SolidBrush
-        Dim printVRect As PointF
+        Dim printCentre As PointF
         Dim printBkBrush As SolidBrush
         Dim strFormat As StringFormat
 
@@ -227,7 +227,7 @@ notextbox:
         bitmap = New System.Drawing.Bitmap(imgWidth, imgHeight)
         canvas = Graphics.FromImage(bitmap)
         printFont = New Font(imgSfont, imgFntsize)
-        printVRect = New PointF(40, 16)
+        printCentre = New PointF(40, 16)
         printBrush = New SolidBrush(imgScolor)
         printBkBrush = New SolidBrush(Color.White)
 
@@ -237,7 +237,7 @@ notextbox:
 
         printBkBrush.Color = Color.White
         canvas.FillRectangle(printBkBrush, 0, 0, imgWidth, imgHeight)
-        canvas.DrawString(TText, printFont, printBrush, printVRect, strFormat)
+        canvas.DrawString(TText, printFont, printBrush, printCentre, strFormat)
         canvas.Dispose()
         printFont.Dispose()
         printBrush.Dispose()
@@ -268,7 +268,7 @@ notextbox:
         Dim canvas As Graphics
         Dim printFont As Font
         Dim printBrush As SolidBrush
-        Dim printVRect As PointF
+        Dim printCentre As PointF
         Dim printBkBrush As SolidBrush
         Dim strFormat As StringFormat
         'Variables for for the textbox data
@@ -281,7 +281,7 @@ notextbox:
         bitmap = New System.Drawing.Bitmap(imgWidth, imgHeight)
         canvas = Graphics.FromImage(bitmap)
         printFont = New Font(imgSfont, imgFntsize)
-        printVRect = New PointF(40, 16)
+        printCentre = New PointF(40, 16)
         printBrush = New SolidBrush(imgScolor)
         printBkBrush = New SolidBrush(Color.Black)
 
@@ -291,7 +291,7 @@ notextbox:
 
         printBkBrush.Color = Color.Black
         canvas.FillRectangle(printBkBrush, 0, 0, imgWidth, imgHeight)
-        canvas.DrawString(TText, printFont, printBrush, printVRect, strFormat)
+        canvas.DrawString(TText, printFont, printBrush, printCentre, strFormat)
         canvas.Dispose()
         printFont.Dispose()
         printBrush.Dispose()
@@ -332,7 +332,7 @@ notextbox:
         Dim canvas As Graphics
         Dim printFont As Font
         Dim printBrush As SolidBrush
-        Dim printVRect As PointF
+        Dim printCentre As PointF
         Dim printBkBrush As SolidBrush
         Dim strFormat As StringFormat
 
@@ -347,7 +347,7 @@ notextbox:
         bitmap = New System.Drawing.Bitmap(imgWidth, imgHeight)
         canvas = Graphics.FromImage(bitmap)
         printFont = New Font(imgSfont, imgFntsize)
-        printVRect = New PointF(40, 16)
+        printCentre = New PointF(40, 16)
         printBrush = New SolidBrush(imgScolor)
         printBkBrush = New SolidBrush(Color.White)
 
@@ -357,7 +357,7 @@ notextbox:
 
         printBkBrush.Color = Color.White
         canvas.FillRectangle(printBkBrush, 0, 0, imgWidth, imgHeight)
-        canvas.DrawString(TText, printFont, printBrush, printVRect, strFormat)
+        canvas.DrawString(TText, printFont, printBrush, printCentre, strFormat)
         canvas.Dispose()
         printFont.Dispose()
         printBrush.Dispose()
@@ -389,7 +389,7 @@ notext:
         Dim canvas As Graphics
         Dim printFont As Font
         Dim printBrush As SolidBrush
-        Dim printVRect As PointF
+        Dim printCentre As PointF
         Dim printBkBrush As SolidBrush
         Dim strFormat As StringFormat
 
@@ -404,7 +404,7 @@ notext:
         bitmap = New System.Drawing.Bitmap(imgWidth, imgHeight)
         canvas = Graphics.FromImage(bitmap)
         printFont = New Font(imgSfont, imgFntsize)
-        printVRect = New PointF(40, 16)
+        printCentre = New PointF(40, 16)
         printBrush = New SolidBrush(imgScolor)
         printBkBrush = New SolidBrush(Color.Black)
 
@@ -414,7 +414,7 @@ notext:
 
         printBkBrush.Color = Color.Black
         canvas.FillRectangle(printBkBrush, 0, 0, imgWidth, imgHeight)
-        canvas.DrawString(TText, printFont, printBrush, printVRect, strFormat)
+        canvas.DrawString(TText, printFont, printBrush, printCentre, strFormat)
         canvas.Dispose()
         printFont.Dispose()
         printBrush.Dispose()
