@@ -1,6 +1,6 @@
 Imports System.Drawing
 Imports System.Drawing.Imaging
-Imports System.io
+Imports System.IO
 
 
 ''' <summary>
